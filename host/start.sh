@@ -10,7 +10,7 @@ if [ ! -d $data ]; then
 fi
 runuser -u postgres -- $bin/pg_ctl -D $data status >/dev/null ||
     runuser -u postgres -- $bin/pg_ctl -D $data -o "-h 127.0.0.1 -p 5432 -k /tmp" -l $data/log -w start
-psql -h 127.0.0.1 -U postgres -q -f src/Database/schema.sql
+PGOPTIONS="-c client_min_messages=warning" psql -h 127.0.0.1 -U postgres -q -f src/Database/schema.sql
 dotnet build src -nologo -v q
 nginx -p "$PWD" -c host/nginx.conf -s stop 2>/dev/null || true
 pkill -f fastcgi-mono-server4 || true

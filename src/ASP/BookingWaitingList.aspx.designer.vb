@@ -408,6 +408,10 @@ Namespace ASP
             parser.AddParsedSubObject(bookedItem)
             cancelledItem = Me.__BuildControl__control25()
             parser.AddParsedSubObject(cancelledItem)
+            ' Mono's HtmlSelect empties Items on DataBind even with no DataSource: bind the two options back in.
+            statusSelect.DataSource = New ListItem() {bookedItem, cancelledItem}
+            statusSelect.DataTextField = "Text"
+            statusSelect.DataValueField = "Value"
             Return statusSelect
         End Function
 
