@@ -14,6 +14,8 @@
     
          }
          </style>
+    <script type="text/javascript" src="../jqueryui/js/jquery.js"></script>
+    <script type="text/javascript" src="../jqueryui/js/jquery-ui.js"></script>
    
     <link href="../jqueryui/css/cupertino/jquery-ui-1.10.0.custom.css" rel="stylesheet"
         type="text/css" />
@@ -23,6 +25,17 @@
   
    
     <link href="../CSS/jquery-DT-pagination.css" rel="stylesheet" type="text/css" />
+    <script type="text/javascript">
+        // Date pickers on From and To, in the dd/MM/yyyy form the server reads; run on every load and postback.
+        function dateload() {
+            $(function () { $('#txtfrom, #txtto').datepicker({ dateFormat: 'dd/mm/yy' }); });
+        }
+
+        // Shows a message to the user under a title.
+        function ShowError(title, message) {
+            $('<div></div>').text(message).dialog({ title: title, modal: true, buttons: { OK: function () { $(this).dialog('close'); } } });
+        }
+    </script>
 </head>
 <body>
     <form id="form1" runat="server">
