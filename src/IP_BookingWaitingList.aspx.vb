@@ -37,7 +37,7 @@ Partial Public Class IP_BookingWaitingList
         End If
 
         If txtPatientName.Value.Trim.Length > 0 Then
-            strUnion = strUnion & " upper(PTC_PTNAME) LIKE '%" & txtPatientName.Value.Trim.ToUpper.Replace("'", "") & "%' AND "
+            strUnion = strUnion & " upper(PTC_PTNAME) LIKE '%" & txtPatientName.Value.Trim.ToUpper.Replace("'", "''") & "%' AND "
         End If
 
         strUnion = strUnion.Trim

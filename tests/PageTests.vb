@@ -51,9 +51,13 @@ Public Class PageTests
         Book("IP1", "PT000123", 0)
         Book("IP2", "PT000456", 0)
 
+        Run("INSERT INTO PATIENT VALUES ('PT000789', 'Mr.', 'Sean O''Neill')")
+        Book("IP3", "PT000789", 0)
+
         Dim page As PageClient = New PageClient().Open().Post("txtPatientName", "sMi", "BtnShow", " Search ")
 
         Assert.Equal({"IP1"}, page.Rows().Keys)
+        Assert.Equal({"IP3"}, page.Post("txtPatientName", "o'n", "BtnShow", " Search ").Rows().Keys)
     End Sub
 
     <Fact>
