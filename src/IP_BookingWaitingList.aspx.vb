@@ -20,8 +20,6 @@ Partial Public Class IP_BookingWaitingList
 
         Dim strUnion As String = ""
 
-        Dim _genFunc As New GenFunction
-        Dim dataSet As New DataTable
         Dim fromDateTxt As New Date
         _genFunc.ConvertToDate(txtfrom.Value, fromDateTxt, "dd/MM/yyyy")
         Dim toDateTxt As New Date
@@ -88,9 +86,6 @@ Partial Public Class IP_BookingWaitingList
     Protected Sub btSave_Click(sender As Object, e As System.EventArgs) Handles btSave.Click
         Dim _roomBlockList As New List(Of RoomBlockDto)
         If rptIpRomBook.Items.Count > 0 Then
-            Dim searchStr As String = ""
-            Dim count As Integer = 0
-
             Dim _roomBlock As RoomBlockDto
             Dim row As Integer
 
