@@ -201,9 +201,7 @@ Namespace ASP
             button.Text = " Search "
             CType(button, IAttributeAccessor).SetAttribute("style", "margin-top:0px;")
             button.ToolTip = "Search Details"
-            Dim widthTarget As Button = button
-            Dim width As New Unit(90.0R, UnitType.Percentage)
-            widthTarget.Width = width
+            button.Width = New Unit(90.0R, UnitType.Percentage)
             Return button
         End Function
 
