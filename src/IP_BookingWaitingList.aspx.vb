@@ -18,7 +18,7 @@ Partial Public Class IP_BookingWaitingList
 
     Private Sub roomBookingSearch()
 
-        Dim strUnion As String = ""
+        Dim strCondition As String = ""
 
         Dim fromDateTxt As New Date
         _genFunc.ConvertToDate(txtfrom.Value, fromDateTxt, "dd/MM/yyyy")
@@ -31,22 +31,22 @@ Partial Public Class IP_BookingWaitingList
             txtPatientID.Value = _patientBLL.PatientNumberConvert(txtPatientID.Value.Trim)
 
             RunScript("$('#txtPatientID').val('" & HttpUtility.JavaScriptStringEncode(txtPatientID.Value) & "')")
-            strUnion = "  IPADMISS.PT_NO= '" & txtPatientID.Value.Trim.Replace("'", "''") & "'  AND "
+            strCondition = "  IPADMISS.PT_NO= '" & txtPatientID.Value.Trim.Replace("'", "''") & "'  AND "
         End If
 
         If txtPatientName.Value.Trim.Length > 0 Then
-            strUnion = strUnion & " upper(PTC_PTNAME) LIKE '%" & txtPatientName.Value.Trim.ToUpper.Replace("'", "''") & "%' AND "
+            strCondition = strCondition & " upper(PTC_PTNAME) LIKE '%" & txtPatientName.Value.Trim.ToUpper.Replace("'", "''") & "%' AND "
         End If
 
-        strUnion = strUnion.Trim
-        If Right(strUnion.ToUpper, 4) = " AND" Then
-            strUnion = strUnion.Substring(0, strUnion.Length - 4)
-        ElseIf Right(strUnion.ToUpper, 3) = " OR" Then
-            strUnion = strUnion.Substring(0, strUnion.Length - 3)
+        strCondition = strCondition.Trim
+        If Right(strCondition.ToUpper, 4) = " AND" Then
+            strCondition = strCondition.Substring(0, strCondition.Length - 4)
+        ElseIf Right(strCondition.ToUpper, 3) = " OR" Then
+            strCondition = strCondition.Substring(0, strCondition.Length - 3)
         End If
 
 
-        dt = _ipAdmissionBLL.IPSearchRoomBooking(Session("HoCode").ToString, fromDateTxt, toDateTxt, strUnion)
+        dt = _ipAdmissionBLL.IPSearchRoomBooking(Session("HoCode").ToString, fromDateTxt, toDateTxt, strCondition)
         rptIpRomBook.DataSource = dt
         rptIpRomBook.DataBind()
 
